@@ -1,0 +1,107 @@
+''' <summary>
+''' The jobs of the build issue, and the client's own branches: Begin/End, ...Async with its
+''' Completed event, faults, cancelling and the header that comes back.
+''' </summary>
+<Collection("service")>
+Public Class ClientTests
+    Private ReadOnly service As ServiceFixture
+
+    Public Sub New(ByVal service As ServiceFixture)
+        Me.service = service
+    End Sub
+
+    <Fact>
+    Public Sub FolderDocumentListAndContents()
+        Dim client As DocumentManagement = Me.service.Client()
+        Dim root As Node = client.GetRootNode("EnterpriseWS")
+        Assert.Equal(root.ID, client.GetRootNode("EnterpriseWS").ID)
+        Assert.True(root.IsContainer)
+        Dim folder As Node = client.CreateFolder(root.ID, "Docs " & Guid.NewGuid().ToString("N"), "a folder", Nothing)
+        Assert.Equal(root.ID, folder.ParentID)
+        Dim bytes() As Byte = System.Text.Encoding.UTF8.GetBytes("hello")
+        Dim doc As Node = client.CreateDocument(folder.ID, "hello.txt", Nothing, False, Nothing, New Attachment With {.FileName = "hello.txt", .Contents = bytes})
+        Assert.Equal(1, doc.VersionInfo.VersionNum)
+        Assert.Equal(5L, doc.VersionInfo.FileDataSize)
+        Assert.Equal("hello.txt", client.GetNode(doc.ID).Name)
+        Dim listed() As Node = client.ListNodes(folder.ID, False)
+        Assert.Equal(New Integer() {doc.ID}, listed.Select(Function(n) n.ID).ToArray())
+        Assert.Equal(1, client.GetNode(folder.ID).ContainerInfo.ChildCount)
+        Assert.Null(client.ListNodes(folder.ID, True)(0).VersionInfo)
+        Assert.Equal(bytes, client.GetVersionContents(doc.ID, 1).Contents)
+    End Sub
+
+    <Fact>
+    Public Sub BeginEndReturnsTheResult()
+        Dim client As DocumentManagement = Me.service.Client()
+        Dim root As Node = client.GetRootNode("EnterpriseWS")
+        Dim pending As IAsyncResult = client.BeginGetNode(root.ID, Nothing, Nothing)
+        Assert.Equal("EnterpriseWS", client.EndGetNode(pending).Name)
+    End Sub
+
+    <Fact>
+    Public Sub AsyncRaisesCompletedWithResultAndUserState()
+        Dim client As DocumentManagement = Me.service.Client()
+        Dim root As Node = client.GetRootNode("EnterpriseWS")
+        Dim done As New System.Threading.ManualResetEventSlim()
+        Dim args As GetNodeCompletedEventArgs = Nothing
+        AddHandler client.GetNodeCompleted, Sub(sender, e)
+                                                args = e
+                                                done.Set()
+                                            End Sub
+        client.GetNodeAsync(root.ID, "state")
+        Assert.True(done.Wait(10000))
+        Assert.Null(args.Error)
+        Assert.Equal("state", args.UserState)
+        Assert.Equal(root.ID, args.Result.ID)
+    End Sub
+
+    <Fact>
+    Public Sub FaultReachesBlockingAndAsyncCallers()
+        Dim client As DocumentManagement = Me.service.Client()
+        Dim fault As System.Web.Services.Protocols.SoapException = Assert.Throws(Of System.Web.Services.Protocols.SoapException)(Sub() client.GetNode(12345678))
+        Assert.Contains("12345678", fault.Message)
+        Assert.Throws(Of System.Web.Services.Protocols.SoapException)(Sub() client.EndGetNode(client.BeginGetNode(12345678, Nothing, Nothing)))
+        Dim done As New System.Threading.ManualResetEventSlim()
+        Dim args As GetNodeCompletedEventArgs = Nothing
+        AddHandler client.GetNodeCompleted, Sub(sender, e)
+                                                args = e
+                                                done.Set()
+                                            End Sub
+        client.GetNodeAsync(12345678)
+        Assert.True(done.Wait(10000))
+        Assert.IsType(Of System.Web.Services.Protocols.SoapException)(args.Error)
+        Assert.Throws(Of System.Reflection.TargetInvocationException)(Function() args.Result)
+    End Sub
+
+    <Fact>
+    Public Sub MissingTokenIsAFault()
+        Dim client As DocumentManagement = Me.service.Client()
+        client.OTAuthenticationValue = Nothing
+        Assert.Throws(Of System.Web.Services.Protocols.SoapException)(Function() client.GetRootNode("EnterpriseWS"))
+    End Sub
+
+    <Fact>
+    Public Sub CancelAsyncReportsCancelled()
+        Dim client As DocumentManagement = Me.service.Client()
+        Dim done As New System.Threading.ManualResetEventSlim()
+        Dim args As GetRootNodeCompletedEventArgs = Nothing
+        AddHandler client.GetRootNodeCompleted, Sub(sender, e)
+                                                    args = e
+                                                    done.Set()
+                                                End Sub
+        client.GetRootNodeAsync("EnterpriseWS", "pending")
+        client.CancelAsync("pending")
+        Assert.True(done.Wait(10000))
+        Assert.True(args.Cancelled)
+        Assert.Throws(Of InvalidOperationException)(Function() args.Result)
+    End Sub
+
+    <Fact>
+    Public Sub ReturnedHeaderReplacesTheToken()
+        Dim client As DocumentManagement = Me.service.Client()
+        Dim sent As OTAuthentication = client.OTAuthenticationValue
+        client.GetRootNode("EnterpriseWS")
+        Assert.NotSame(sent, client.OTAuthenticationValue)
+        Assert.Equal("token", client.OTAuthenticationValue.AuthenticationToken)
+    End Sub
+End Class
