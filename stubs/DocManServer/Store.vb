@@ -17,12 +17,15 @@ Partial Public Class Store
     Private lastID As Integer = 1999
 
     ''' <summary>
-    ''' Runs the operation of that name with the deserialized arguments, one call at a time.
+    ''' Runs the operation of that name with the deserialized arguments, one call at a time,
+    ''' and audits it when it succeeds.
     ''' </summary>
     Public Function Perform(ByVal name As String, ByVal args() As Object) As Object
         SyncLock Me
             Try
-                Return Me.GetType().GetMethod(name).Invoke(Me, args)
+                Dim result As Object = Me.GetType().GetMethod(name).Invoke(Me, args)
+                Me.Audit(name, args, result)
+                Return result
             Catch ex As Reflection.TargetInvocationException
                 Throw ex.InnerException
             End Try
