@@ -54,7 +54,8 @@ Public Class Server
                 If token Is Nothing OrElse token.InnerText = "" Then Throw New UnauthorizedAccessException("The OTAuthentication header with an AuthenticationToken is required.")
                 Dim method As Reflection.MethodInfo = GetType(DocumentManagement).GetMethod(name)
                 Dim serializers() As XmlSerializer = cache.GetOrAdd(name, Function(key) Server.Serializers(method))
-                Dim args() As Object = CType(serializers(0).Deserialize(New XmlNodeReader(body.SelectSingleNode("*"))), Object())
+                ' Read from text: Mono's XmlNodeReader misreads an xsi:type after a first one.
+                Dim args() As Object = CType(serializers(0).Deserialize(XmlReader.Create(New StringReader(body.SelectSingleNode("*").OuterXml))), Object())
                 Dim result As Object = Me.Store.Perform(name, args)
                 writer.WriteStartElement("soap", "Header", SoapNs)
                 writer.WriteStartElement("OTAuthentication", AuthNs)
