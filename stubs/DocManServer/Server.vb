@@ -98,8 +98,11 @@ Public Class Server
             results.Add(New XmlReflectionMember With {.MemberName = name & "Result", .MemberType = method.ReturnType, .XmlAttributes = New XmlAttributes(method.ReturnTypeCustomAttributes)})
         End If
         Dim importer As New XmlReflectionImporter(Ns)
-        Return XmlSerializer.FromMappings(New XmlMapping() {
+        Dim mappings() As XmlMapping = {
             importer.ImportMembersMapping(name, Ns, members.ToArray(), True),
-            importer.ImportMembersMapping(name & "Response", Ns, results.ToArray(), True)})
+            importer.ImportMembersMapping(name & "Response", Ns, results.ToArray(), True)}
+        ' One FromMappings call per mapping: Mono keys the mappings of one call by their members'
+        ' types, so a request and a response of the same single type (CreateNode) would clash.
+        Return mappings.Select(Function(mapping) XmlSerializer.FromMappings(New XmlMapping() {mapping})(0)).ToArray()
     End Function
 End Class
