@@ -19,10 +19,9 @@ Partial Public Class Store
         Me.Find(ID)
         Dim stored As NodeRights = Nothing
         If Not Me.storedRights.TryGetValue(ID, stored) Then
-            Dim all As New NodePermissions With {.AddItemsPermission = True, .DeletePermission = True, .DeleteVersionsPermission = True, .EditAttributesPermission = True, .EditPermissionsPermission = True, .ModifyPermission = True, .ReservePermission = True, .SeeContentsPermission = True, .SeePermission = True}
             stored = New NodeRights With {
-                .OwnerRight = New NodeRight With {.RightID = UserID, .Type = "Owner", .Permissions = all},
-                .OwnerGroupRight = New NodeRight With {.Type = "OwnerGroup", .Permissions = Store.Copy(all)},
+                .OwnerRight = New NodeRight With {.RightID = UserID, .Type = "Owner", .Permissions = Store.AllPermissions()},
+                .OwnerGroupRight = New NodeRight With {.Type = "OwnerGroup", .Permissions = Store.AllPermissions()},
                 .PublicRight = New NodeRight With {.Type = "Public", .Permissions = New NodePermissions With {.SeePermission = True, .SeeContentsPermission = True}}}
             Me.storedRights(ID) = stored
         End If

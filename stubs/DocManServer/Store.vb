@@ -101,8 +101,7 @@ Partial Public Class Store
     ''' </summary>
     Friend Function AddVersionOf(ByVal ID As Integer, ByVal metadata As Metadata, ByVal attach As Attachment, ByVal major As Boolean) As Version
         Dim node As Node = Me.Find(ID)
-        Dim versions As List(Of Version) = Nothing
-        If Not Me.Versions.TryGetValue(ID, versions) Then Throw New ArgumentException("Node " & ID & " has no versions.")
+        Dim versions As List(Of Version) = Me.VersionsOf(ID)
         Dim last As Version = versions.LastOrDefault()
         Dim version As New Version With {.NodeID = ID, .Metadata = metadata, .CreateDate = Date.Now, .Owner = UserID}
         version.Number = If(last Is Nothing, 0, last.Number) + 1
@@ -133,8 +132,15 @@ Partial Public Class Store
             Dim last As Version = versions.LastOrDefault()
             copy.VersionInfo = New NodeVersionInfo With {.VersionNum = If(last Is Nothing, 0, last.Number), .AdvancedVersionControl = node.VersionInfo IsNot Nothing AndAlso node.VersionInfo.AdvancedVersionControl, .FileDataSize = If(last Is Nothing, 0, last.FileDataSize)}
         End If
-        copy.Permissions = New NodePermissions With {.AddItemsPermission = True, .DeletePermission = True, .DeleteVersionsPermission = True, .EditAttributesPermission = True, .EditPermissionsPermission = True, .ModifyPermission = True, .ReservePermission = True, .SeeContentsPermission = True, .SeePermission = True}
+        copy.Permissions = Store.AllPermissions()
         Return copy
+    End Function
+
+    ''' <summary>
+    ''' Every permission, as the one user has on every node.
+    ''' </summary>
+    Friend Shared Function AllPermissions() As NodePermissions
+        Return New NodePermissions With {.AddItemsPermission = True, .DeletePermission = True, .DeleteVersionsPermission = True, .EditAttributesPermission = True, .EditPermissionsPermission = True, .ModifyPermission = True, .ReservePermission = True, .SeeContentsPermission = True, .SeePermission = True}
     End Function
 
     ''' <summary>
