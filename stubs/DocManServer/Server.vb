@@ -44,7 +44,13 @@ Public Class Server
         Dim name As String = context.Request.Headers("SOAPAction").Trim(""""c)
         name = name.Substring(name.LastIndexOf("/"c) + 1)
         Dim request As New XmlDocument()
-        request.Load(context.Request.InputStream)
+        Try
+            request.Load(context.Request.InputStream)
+        Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is XmlException OrElse TypeOf ex Is HttpListenerException
+            ' The caller went away before its request arrived, as a cancelled call does.
+            context.Response.Abort()
+            Return
+        End Try
         Dim token As XmlNode = request.SelectSingleNode("//*[local-name()='OTAuthentication' and namespace-uri()='" & AuthNs & "']/*[local-name()='AuthenticationToken']")
         Dim body As XmlElement = CType(request.GetElementsByTagName("Body", SoapNs)(0), XmlElement)
         Dim output As New MemoryStream()
@@ -80,7 +86,7 @@ Public Class Server
         Try
             context.Response.OutputStream.Write(output.ToArray(), 0, CInt(output.Length))
             context.Response.Close()
-        Catch ex As HttpListenerException
+        Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is HttpListenerException
             ' The caller went away, as a cancelled call does.
         End Try
     End Sub

@@ -82,18 +82,40 @@ Public Class ClientTests
 
     <Fact>
     Public Sub CancelAsyncReportsCancelled()
-        Dim client As DocumentManagement = Me.service.Client()
-        Dim done As New System.Threading.ManualResetEventSlim()
-        Dim args As GetRootNodeCompletedEventArgs = Nothing
-        AddHandler client.GetRootNodeCompleted, Sub(sender, e)
-                                                    args = e
-                                                    done.Set()
-                                                End Sub
-        client.GetRootNodeAsync("EnterpriseWS", "pending")
-        client.CancelAsync("pending")
-        Assert.True(done.Wait(10000))
-        Assert.True(args.Cancelled)
-        Assert.Throws(Of InvalidOperationException)(Function() args.Result)
+        ' The stand-in as the README starts it, in a process of its own: there a thread's unhandled
+        ' exception ends the stand-in, where the test host would keep it to itself.
+        Dim url As String = ServiceFixture.FreeUrl()
+        Dim start As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DocManServer.exe") & """ " & url) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using standIn As Process = Process.Start(start)
+            Try
+                standIn.StandardOutput.ReadLine()
+                Dim client As DocumentManagement = Me.service.Client()
+                client.Url = url
+                Dim cancelled As New System.Collections.Concurrent.ConcurrentBag(Of GetRootNodeCompletedEventArgs)
+                Dim done As New System.Threading.CountdownEvent(20)
+                AddHandler client.GetRootNodeCompleted, Sub(sender, e)
+                                                            cancelled.Add(e)
+                                                            done.Signal()
+                                                        End Sub
+                ' Twenty at a time, each with a state of its own: some callers go away before their
+                ' request is read, some while their answer is written; the stand-in must stay up.
+                For round As Integer = 0 To 19
+                    done.Reset()
+                    For i As Integer = 0 To 19
+                        client.GetRootNodeAsync("EnterpriseWS", round * 20 + i)
+                        client.CancelAsync(round * 20 + i)
+                    Next
+                    Assert.True(done.Wait(10000))
+                Next
+                Assert.Equal(400, cancelled.Count)
+                Assert.All(cancelled, Sub(e) Assert.True(e.Cancelled))
+                Assert.Throws(Of InvalidOperationException)(Function() cancelled.First().Result)
+                Assert.Equal("EnterpriseWS", client.GetRootNode("EnterpriseWS").Name)
+                Assert.False(standIn.WaitForExit(500))
+            Finally
+                If Not standIn.HasExited Then standIn.Kill()
+            End Try
+        End Using
     End Sub
 
     <Fact>

@@ -8,13 +8,20 @@ Public Class ServiceFixture
     Public ReadOnly Url As String
 
     Public Sub New()
+        Me.Url = ServiceFixture.FreeUrl()
+        Me.Server.Start(Me.Url)
+    End Sub
+
+    ''' <summary>
+    ''' A loopback prefix on a port that is free now.
+    ''' </summary>
+    Public Shared Function FreeUrl() As String
         Dim probe As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)
         probe.Start()
         Dim port As Integer = CType(probe.LocalEndpoint, System.Net.IPEndPoint).Port
         probe.Stop()
-        Me.Url = "http://127.0.0.1:" & port & "/"
-        Me.Server.Start(Me.Url)
-    End Sub
+        Return "http://127.0.0.1:" & port & "/"
+    End Function
 
     ''' <summary>
     ''' A client as a caller sets it up: the service's Url and a token.
