@@ -34,9 +34,9 @@ Partial Public Class DocumentManagement
             Me.GetNodeOperationCompleted = AddressOf Me.OnGetNodeOperationCompleted
         End If
         ' userState identifies this call to CancelAsync. A userState that a still-pending call
-        ' already holds makes InvokeAsync throw, so concurrent calls need distinct state
-        ' objects. Completion is raised through the synchronization context captured when the
-        ' call starts.
+        ' already holds makes this call fail with an ArgumentException in the completed event's
+        ' Error, so concurrent calls need distinct state objects. Completion is raised through
+        ' the synchronization context captured when the call starts.
         Me.InvokeAsync("GetNode", New Object() {ID}, Me.GetNodeOperationCompleted, userState)
     End Sub
     
@@ -557,7 +557,7 @@ Partial Public Class DocumentManagement
     
     ''' <summary>
     ''' userState follows the same rule as the other async calls: a value already held by a
-    ''' pending call makes InvokeAsync throw.
+    ''' pending call makes this call fail with an ArgumentException in the completed event.
     ''' </summary>
     Public Overloads Sub ListRenditionsAsync(ByVal nodeID As Integer, ByVal versionNum As Integer, ByVal userState As Object)
         If (Me.ListRenditionsOperationCompleted Is Nothing) Then

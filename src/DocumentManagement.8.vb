@@ -65,8 +65,8 @@ Partial Public Class DocumentManagement
     
     '''<remarks/>
     Public Overloads Sub UpdateVersionAsync(ByVal version As Version)
-        ' Passing Nothing as user state means this call cannot be singled out later through
-        ' CancelAsync.
+        ' Passing Nothing as user state means only CancelAsync(Nothing) can single this call
+        ' out later.
         Me.UpdateVersionAsync(version, Nothing)
     End Sub
     
@@ -509,8 +509,8 @@ Partial Public Class DocumentManagement
     
     '''<remarks/>
     Public Overloads Sub GetNodeAuditRecordsAsync(ByVal ID As Integer)
-        ' Without a user state this call cannot be cancelled on its own, though it can still
-        ' run alongside other calls.
+        ' Nothing counts as a user state: CancelAsync(Nothing) cancels this call, and another
+        ' call without one fails while this one is pending.
         Me.GetNodeAuditRecordsAsync(ID, Nothing)
     End Sub
     

@@ -19,8 +19,8 @@ Partial Public Class DocumentManagement
     End Function
     
     Public Overloads Sub CreateFolderAsync(ByVal parentID As Integer, ByVal name As String, ByVal comment As String, ByVal metadata As Metadata)
-        ' Passing Nothing as userState means the completed event gets a Nothing UserState, so
-        ' completions from several pending calls can't be told apart by state.
+        ' Passing Nothing as userState leaves the completed event no state of the caller's to
+        ' tell this call apart by.
         Me.CreateFolderAsync(parentID, name, comment, metadata, Nothing)
     End Sub
     
