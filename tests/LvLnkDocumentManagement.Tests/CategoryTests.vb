@@ -1,7 +1,7 @@
 Imports System.Web.Services.Protocols
 
 ''' <summary>
-''' The category jobs: a category with a String and an Integer attribute, its definition and
+''' Categories: a category with a String and an Integer attribute, its definition and
 ''' templates, an update with a third attribute, and the upgrade of the nodes holding it.
 ''' </summary>
 <Collection("service")>

@@ -1,6 +1,7 @@
 ''' <summary>
-''' The jobs of the build issue, and the client's own branches: Begin/End, ...Async with its
-''' Completed event, faults, cancelling and the header that comes back.
+''' A folder and a document stored, listed and read back, and the client's own branches:
+''' Begin/End, ...Async with its Completed event, faults, cancelling and the header that comes
+''' back.
 ''' </summary>
 <Collection("service")>
 Public Class ClientTests

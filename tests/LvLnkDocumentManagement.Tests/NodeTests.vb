@@ -1,8 +1,9 @@
 Imports System.Web.Services.Protocols
 
 ''' <summary>
-''' The node jobs (look up, create, list, change, multilingual metadata), each on a folder of
-''' its own, and the faults of their rules: name clashes, missing IDs, a second reservation.
+''' The node operations (look up, create, list, change, multilingual metadata), each on a
+''' folder of its own, and the faults of their rules: name clashes, missing IDs, a second
+''' reservation.
 ''' </summary>
 <Collection("service")>
 Public Class NodeTests

@@ -1,7 +1,7 @@
 Imports System.Web.Services.Protocols
 
 ''' <summary>
-''' The rights, audit and release jobs, each on a folder of its own, and their faults.
+''' The rights, audit and release operations, each on a folder of its own, and their faults.
 ''' </summary>
 <Collection("service")>
 Public Class RightsTests

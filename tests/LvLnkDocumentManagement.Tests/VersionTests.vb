@@ -1,7 +1,7 @@
 Imports System.Web.Services.Protocols
 
 ''' <summary>
-''' The version and rendition jobs, and their context calls, each on a document of its own.
+''' The version and rendition operations, and their context calls, each on a document of its own.
 ''' </summary>
 <Collection("service")>
 Public Class VersionTests
