@@ -581,20 +581,20 @@ Partial Public Class DocumentManagement
     <System.Web.Services.Protocols.SoapHeaderAttribute("OTAuthenticationValue", Direction:=System.Web.Services.Protocols.SoapHeaderDirection.InOut),  _
      System.Web.Services.Protocols.SoapDocumentMethodAttribute("urn:DocMan.service.livelink.opentext.com/CreateFolder", RequestNamespace:="urn:DocMan.service.livelink.opentext.com", ResponseNamespace:="urn:DocMan.service.livelink.opentext.com"& _ 
         "", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-    Public Function CreateFolder(ByVal parentID As Integer, ByVal name As String, ByVal [comment] As String, ByVal metadata As Metadata) As Node
+    Public Function CreateFolder(ByVal parentID As Integer, ByVal name As String, ByVal comment As String, ByVal metadata As Metadata) As Node
         ' The brackets only escape the identifier in Visual Basic. The value is still sent
         ' third, between name and metadata.
-        Dim results() As Object = Me.Invoke("CreateFolder", New Object() {parentID, name, [comment], metadata})
+        Dim results() As Object = Me.Invoke("CreateFolder", New Object() {parentID, name, comment, metadata})
         ' The created folder comes back as a Node, read from the first element of the wrapped
         ' response.
         Return CType(results(0),Node)
     End Function
     
     '''<remarks/>
-    Public Function BeginCreateFolder(ByVal parentID As Integer, ByVal name As String, ByVal [comment] As String, ByVal metadata As Metadata, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
+    Public Function BeginCreateFolder(ByVal parentID As Integer, ByVal name As String, ByVal comment As String, ByVal metadata As Metadata, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
         ' The four request values keep the same order as the sync CreateFolder, so both forms
         ' send an identical request body.
-        Return Me.BeginInvoke("CreateFolder", New Object() {parentID, name, [comment], metadata}, callback, asyncState)
+        Return Me.BeginInvoke("CreateFolder", New Object() {parentID, name, comment, metadata}, callback, asyncState)
     End Function
     
 End Class
